@@ -1,0 +1,51 @@
+Partial Class DraterioSettingsForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DocTrayIcon As System.Windows.Forms.NotifyIcon
+    Friend WithEvents settingsCancelButton As System.Windows.Forms.Button
+    Friend WithEvents TrayContextMenuStrip As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MENU0 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ITEM3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LATE8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LATE2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LATE3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MENU1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ITEM1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ITEM2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LATE1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LATE4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LATE5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LATE6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LATE7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LATE9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LATE10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MENU7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ITEM21 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ITEM22 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ITEM23 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents ITEM24 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ITEM25 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ITEM26 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ITEM27 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ITEM28 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ITEM29 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ITEM30 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ITEM31 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ITEM32 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ITEM33 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ITEM34 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ITEM35 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ITEM4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ITEM5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ITEM6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ITEM7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ITEM8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ITEM9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ITEM10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ITEM11 As System.Windows.Forms.ToolStripMenuItem
+End Class
