@@ -373,6 +373,8 @@ Partial Public Class DraterioSettingsForm
         GetM = M(strInput)
     End Function
 
+    Private Declare Function SetProcessWorkingSetSize Lib "kernel32.dll" (ByVal hProcess As IntPtr, ByVal dwMinimumWorkingSetSize As Integer, ByVal dwMaximumWorkingSetSize As Integer) As Integer
+
     ''' <summary>
     ''' Collecting and waiting for finalizers first means freed objects are gone before the working
     ''' set is trimmed. Passing -1 for both sizes asks Windows to remove as many pages as it can
@@ -437,20 +439,20 @@ Partial Public Class DraterioSettingsForm
         Buttonval = 11
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM12_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM12_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM12.MouseDown
         Buttonval = 12
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM13_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM13_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM13.MouseDown
         Buttonval = 13
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM14_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM14_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM14.MouseDown
         Buttonval = 14
         Loadthebutton(e)
     End Sub
 
-    Private Sub ITEM15_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM15_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM15.MouseDown
         Buttonval = 15
         Loadthebutton(e)
     End Sub
@@ -528,131 +530,131 @@ Partial Public Class DraterioSettingsForm
         Loadthebutton(e)
     End Sub
 
-    Private Sub ITEM41_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM41_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM41.MouseDown
         Buttonval = 41
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM42_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM42_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM42.MouseDown
         Buttonval = 42
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM43_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM43_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM43.MouseDown
         Buttonval = 43
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM44_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM44_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM44.MouseDown
         Buttonval = 44
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM45_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM45_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM45.MouseDown
         Buttonval = 45
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM46_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM46_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM46.MouseDown
         Buttonval = 46
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM47_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM47_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM47.MouseDown
         Buttonval = 47
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM48_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM48_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM48.MouseDown
         Buttonval = 48
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM49_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM49_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM49.MouseDown
         Buttonval = 49
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM50_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM50_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM50.MouseDown
         Buttonval = 50
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM51_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM51_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM51.MouseDown
         Buttonval = 51
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM52_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM52_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM52.MouseDown
         Buttonval = 52
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM53_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM53_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM53.MouseDown
         Buttonval = 53
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM54_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM54_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM54.MouseDown
         Buttonval = 54
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM55_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM55_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM55.MouseDown
         Buttonval = 55
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM61_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM61_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM61.MouseDown
         Buttonval = 61
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM62_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM62_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM62.MouseDown
         Buttonval = 62
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM63_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM63_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM63.MouseDown
         Buttonval = 63
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM64_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM64_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM64.MouseDown
         Buttonval = 64
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM65_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM65_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM65.MouseDown
         Buttonval = 65
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM66_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM66_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM66.MouseDown
         Buttonval = 66
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM67_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM67_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM67.MouseDown
         Buttonval = 67
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM68_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM68_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM68.MouseDown
         Buttonval = 68
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM69_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM69_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM69.MouseDown
         Buttonval = 69
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM70_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM70_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM70.MouseDown
         Buttonval = 70
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM71_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM71_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM71.MouseDown
         Buttonval = 71
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM72_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM72_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM72.MouseDown
         Buttonval = 72
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM73_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM73_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM73.MouseDown
         Buttonval = 73
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM74_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM74_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM74.MouseDown
         Buttonval = 74
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM75_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM75_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM75.MouseDown
         Buttonval = 75
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM101_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM101_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM101.MouseDown
         Buttonval = 101
         Loadthebutton(e)
     End Sub
-    Private Sub ITEM102_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub ITEM102_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM102.MouseDown
         Buttonval = 102
         Loadthebutton(e)
     End Sub

@@ -4,9 +4,11 @@ Partial Public Class DraterioSettingsForm
     Inherits System.Windows.Forms.Form
 
     Public changenet As Integer
-    Public grttl() As String
+    Public changeres, changelate, changegr, onceres, oncelate, oncegr As Integer
+    Public grttl(375) As String
+    Public grloc(375) As String
     Public REGSTATUS As String
-    Public xmlfeed() As String
+    Public xmlfeed(16) As String
     Public feednumber As Integer
     Public feederrors As Integer
     Public stopp As DateTime
@@ -88,6 +90,48 @@ Partial Public Class DraterioSettingsForm
         End If
     End Sub
 
+
+    ''' <summary>
+    ''' Loads feed number feednumber, read from xmlfeed, into its fifteen story items ITEM(b) to
+    ''' ITEM(b+14): slot b takes the channel's own title and link, the others its first fourteen
+    ''' stories. Slots without a story are emptied and hidden, and so is the whole block of a feed
+    ''' that cannot be read, which also counts in feederrors.
+    ''' </summary>
+    Public Sub Loadthefeed()
+        Dim first As Integer = ((Me.feednumber - 1) \ 4) * 100 + ((Me.feednumber - 1) Mod 4) * 20 + 1
+        Dim titles As New List(Of String)
+        Dim links As New List(Of String)
+        If Me.feednumber > 4 Then
+            ' A custom feed without an address is not in use: it is no error, and its entry does not show.
+            Me.MenuItems("FEED" & (Me.feednumber - 4)).Visible = (Me.xmlfeed(Me.feednumber) <> "")
+        End If
+        If Me.xmlfeed(Me.feednumber) <> "" Then
+            Try
+                Dim doc As New XmlDocument
+                doc.Load(Me.xmlfeed(Me.feednumber))
+                ' RSS 2.0 nests the stories in the channel, RSS 1.0 puts them beside it in other
+                ' namespaces: in document order and by local name, the channel comes first either way.
+                For Each node As XmlNode In doc.SelectNodes("//*[local-name()='channel' or local-name()='item']")
+                    If titles.Count < 15 Then
+                        titles.Add(System.Text.RegularExpressions.Regex.Replace(node.SelectSingleNode("*[local-name()='title']").InnerText, "\s+", " ").Trim())
+                        links.Add(node.SelectSingleNode("*[local-name()='link']").InnerText.Trim())
+                    End If
+                Next
+                If titles.Count = 0 Then Throw New XmlException("No RSS channel in " & Me.xmlfeed(Me.feednumber))
+            Catch ex As Exception
+                titles.Clear()
+                links.Clear()
+                Me.feederrors = Me.feederrors + 1
+            End Try
+        End If
+        For slot As Integer = 0 To 14
+            Dim item As ToolStripItem = Me.MenuItems("ITEM" & (first + slot))
+            Me.grloc(first + slot) = If(slot < titles.Count, titles(slot), "")
+            Me.grttl(first + slot) = If(slot < links.Count, links(slot), "")
+            item.Text = Me.grloc(first + slot)
+            item.Visible = (slot < titles.Count)
+        Next
+    End Sub
 
     Private Sub Label4_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
 

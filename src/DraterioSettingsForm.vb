@@ -57,6 +57,15 @@ Partial Public Class DraterioSettingsForm
         e.Handled = True
     End Sub
 
+    ''' <summary>
+    ''' The first refresh, then the timer that repeats it.
+    ''' </summary>
+    Private Sub DraterioSettingsForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        start = Now
+        refreshme()
+        Timer1.Start()
+    End Sub
+
     Private Sub AlarmSettingsForm_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
 
     End Sub
