@@ -8,7 +8,7 @@ Public Class Form3
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.Controls.Add(New System.Windows.Forms.Label With {.AutoSize = True, .Location = New System.Drawing.Point(12, 12), .Text = "To register DocTray, visit http://www.softwarevendor.example/register"})
-        Me.ClientSize = New System.Drawing.Size(400, 40)
+        Me.ClientSize = New System.Drawing.Size(440, 40)
         Me.Text = "Register DocTray"
     End Sub
 
