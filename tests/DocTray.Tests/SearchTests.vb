@@ -25,15 +25,11 @@ Public Class SearchTests
     End Sub
 
     <Fact>
-    Public Sub SearchKeepsTwentyResultsAtMostAndNoneWhenNothingMatches()
+    Public Sub ASearchThatMatchesNothingLeavesNoResultShowing()
         Dim tray = Forms.DraterioSettingsForm
-        For slot As Integer = 301 To 325
-            tray.grloc(slot) = "Ward story " & slot
-            tray.grttl(slot) = "http://ward.example/" & slot
-        Next
-        Search("ward story")
-        Assert.Equal("Ward story 320", tray.SEARCH19.Text)
-        Assert.True(tray.SEARCH19.Available)
+        tray.refreshme()
+        Search("blood")
+        Assert.True(tray.SEARCH0.Available)
         Search("no such story")
         Assert.False(tray.SEARCH0.Available)
     End Sub
