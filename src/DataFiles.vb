@@ -12,13 +12,13 @@ Module DataFiles
         Return Path.Combine(folder, name)
     End Function
 
+    Function ReadLines(ByVal name As String) As List(Of String)
+        Dim data As String = DataPath(name)
+        Return If(File.Exists(data), File.ReadAllLines(data).ToList(), New List(Of String))
+    End Function
+
     Function ReadRows(ByVal name As String) As List(Of String())
-        ReadRows = New List(Of String())
-        If File.Exists(DataPath(name)) Then
-            For Each line As String In File.ReadAllLines(DataPath(name))
-                ReadRows.Add(line.Split(ControlChars.Tab))
-            Next
-        End If
+        Return ReadLines(name).Select(Function(line) line.Split(ControlChars.Tab)).ToList()
     End Function
 
     ''' <summary>

@@ -19,8 +19,7 @@ Public Class Form1
     ''' goes.
     ''' </summary>
     Public Sub SaveLocation(ByVal link As String, ByVal title As String)
-        Dim lines As New List(Of String)
-        If File.Exists(DataPath(SavedFile)) Then lines.AddRange(File.ReadAllLines(DataPath(SavedFile)))
+        Dim lines As List(Of String) = ReadLines(SavedFile)
         lines.Add(link & ControlChars.Tab & title)
         If lines.Count > 20 Then lines.RemoveAt(0)
         File.WriteAllLines(DataPath(SavedFile), lines)
