@@ -16,7 +16,8 @@ Module Module1
     ' to be run under full trust
     Public Plaintext As String
 
-    <DllImport("kernel32.dll")> _
+    ' kernel32 exports ZeroMemory under its real name, RtlZeroMemory
+    <DllImport("kernel32.dll", EntryPoint:="RtlZeroMemory")> _
     Public Sub ZeroMemory(ByVal addr As IntPtr, ByVal size As Integer)
     End Sub
 
@@ -27,8 +28,8 @@ Module Module1
         ' Create a new DES key.
         objDESprovider = DES.Create
 
-        ' Return a key.
-        Return System.Text.Encoding.ASCII.GetString(objDESprovider.Key)
+        ' Return a key: Latin-1 keeps each of its bytes, those above 127 too, as one character.
+        Return System.Text.Encoding.GetEncoding(28591).GetString(objDESprovider.Key)
     End Function
 
     ' Encrypt the file specified
@@ -50,32 +51,36 @@ Module Module1
         ' Create the output file
         fsOutput = New FileStream(sOutputFilename, FileMode.Create, FileAccess.Write)
 
-        DESalg = New DESCryptoServiceProvider
+        Try
+            DESalg = New DESCryptoServiceProvider
 
-        ' Setting the key and the initialization vector to 
-        ' the same values ensures we can decrypt with only
-        ' the password
-        DESalg.Key = System.Text.Encoding.ASCII.GetBytes(sKey)
-        DESalg.IV = System.Text.Encoding.ASCII.GetBytes(sKey)
+            ' Setting the key and the initialization vector to 
+            ' the same values ensures we can decrypt with only
+            ' the password
+            DESalg.Key = System.Text.Encoding.GetEncoding(28591).GetBytes(sKey)
+            DESalg.IV = System.Text.Encoding.GetEncoding(28591).GetBytes(sKey)
 
 
-        ' Create an encryptor to encrypt the data
-        desencrypt = DESalg.CreateEncryptor()
+            ' Create an encryptor to encrypt the data
+            desencrypt = DESalg.CreateEncryptor()
 
-        ' Setup the streams and the encryption
-        cryptostream = New CryptoStream(fsOutput, desencrypt, CryptoStreamMode.Write)
+            ' Setup the streams and the encryption
+            cryptostream = New CryptoStream(fsOutput, desencrypt, CryptoStreamMode.Write)
 
-        ' Use UTF8 encoding so that international characters can be specified
-        encoding = New UTF8Encoding
+            ' Use UTF8 encoding so that international characters can be specified
+            encoding = New UTF8Encoding
 
-        ' Convert the string into a byte array
-        bytearrayinput = encoding.GetBytes(plaintext)
+            ' Convert the string into a byte array
+            bytearrayinput = encoding.GetBytes(plaintext)
 
-        ' Encrypt the text
-        cryptostream.Write(bytearrayinput, 0, bytearrayinput.Length)
+            ' Encrypt the text
+            cryptostream.Write(bytearrayinput, 0, bytearrayinput.Length)
 
-        ' Close the streams
-        cryptostream.Close()
+            ' Close the streams
+            cryptostream.Close()
+        Finally
+            fsOutput.Close()
+        End Try
     End Sub
 
 
@@ -93,24 +98,26 @@ Module Module1
         ' Setting the key and the initialization vector to 
         ' the same values ensures we can decrypt with only 
         ' the password
-        DESalg.Key = System.Text.Encoding.ASCII.GetBytes(sKey)
-        DESalg.IV = System.Text.Encoding.ASCII.GetBytes(sKey)
+        DESalg.Key = System.Text.Encoding.GetEncoding(28591).GetBytes(sKey)
+        DESalg.IV = System.Text.Encoding.GetEncoding(28591).GetBytes(sKey)
 
         ' Open the input file
         fsInput = New FileStream(sInputFilename, FileMode.Open, FileAccess.Read)
 
-        ' Create a decryptor to decrypt the data
-        desdecrypt = DESalg.CreateDecryptor()
+        Try
+            ' Create a decryptor to decrypt the data
+            desdecrypt = DESalg.CreateDecryptor()
 
-        ' Setup the input stream for the
-        ' decryption
-        cryptostream = New CryptoStream(fsInput, desdecrypt, CryptoStreamMode.Read)
+            ' Setup the input stream for the
+            ' decryption
+            cryptostream = New CryptoStream(fsInput, desdecrypt, CryptoStreamMode.Read)
 
-        Plaintext = New StreamReader(cryptostream).ReadToEnd()
-
-        ' Ensure the input file is flushed and closed
-        fsInput.Flush()
-        fsInput.Close()
+            Plaintext = New StreamReader(cryptostream).ReadToEnd()
+        Finally
+            ' Ensure the input file is flushed and closed
+            fsInput.Flush()
+            fsInput.Close()
+        End Try
 
         Return Plaintext
     End Function

@@ -159,6 +159,12 @@ Public Class TrayTests
         Assert.DoesNotContain("Saved story", File.ReadAllText(secret))
         Assert.Equal("Saved story", Global.DocTray.Module1.DecryptFile(secret, key))
         Assert.Null(Record.Exception(Sub() Global.DocTray.Module1.Main()))
+        ' A key keeps its bytes above 127, and they change what it encrypts.
+        Assert.Contains(Enumerable.Range(0, 8).Select(Function(i) Global.DocTray.Module1.GenerateKey()), Function(k) k.Any(Function(c) AscW(c) > 127))
+        Dim other As String = Path.GetTempFileName()
+        Global.DocTray.Module1.EncryptFile("", secret, "Sample" & ChrW(200) & ChrW(200), "Saved story")
+        Global.DocTray.Module1.EncryptFile("", other, "Sample" & ChrW(202) & ChrW(202), "Saved story")
+        Assert.NotEqual(File.ReadAllBytes(secret), File.ReadAllBytes(other))
     End Sub
 
 End Class
