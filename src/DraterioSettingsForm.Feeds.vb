@@ -174,7 +174,7 @@ Partial Public Class DraterioSettingsForm
 
     Private Sub ToolStripMenuItem15_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SUBMENU20.Click
         Dim answer1 As Integer = MsgBox("Do you really want to clear ALL your saved items?", MsgBoxStyle.OkCancel, "Clear saved items?")
-        If (answer1 = 1) Then
+        If (answer1 = MsgBoxResult.Ok) Then
             Form1.ClearList()
             Form1.LoadLocation()
             Me.DocTrayIcon.BalloonTipTitle = "Saved Items Cleared"
@@ -379,7 +379,7 @@ Partial Public Class DraterioSettingsForm
 
     Private Sub SUBMENU60_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SUBMENU60.Click
         Dim answer1 As Integer = MsgBox("Do you really want to clear ALL your search items?", MsgBoxStyle.OkCancel, "Clear saved items?")
-        If (answer1 = 1) Then
+        If (answer1 = MsgBoxResult.Ok) Then
             Form2.ClearList()
             Form2.LoadLocation()
             Me.DocTrayIcon.BalloonTipTitle = "Search Items Cleared"
