@@ -30,7 +30,7 @@ Partial Public Class DraterioSettingsForm
     ''' <summary>
     ''' These handlers run on MouseDown, so they fire for any mouse button and before the click
     ''' completes. Each passes its own number through Buttonval and hands the event args on
-    ''' unchanged. The numbers are ITEM172 to ITEM175 here.
+    ''' unchanged.
     ''' </summary>
     Private Sub ITEM172_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM172.MouseDown
         Buttonval = 172

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Feeds loaded from the stand-in: refresh, story links, errors, Refresh now and the new-story
-''' alert (jobs 2, 5 and 6).
+''' alert.
 ''' </summary>
 Public Class FeedTests
 

@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' Form1: saved stories and the custom feeds window (jobs 3, 4 and 8).
+''' Form1: saved stories and the custom feeds window.
 ''' </summary>
 Public Class SavedTests
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Form2: searching the loaded stories (job 9).
+''' Form2: searching the loaded stories.
 ''' </summary>
 Public Class SearchTests
 

@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' The start, the window and the tray menu's own jobs (jobs 1, 7 and 10 to 17).
+''' The start, the window and the tray menu's own commands.
 ''' </summary>
 Public Class TrayTests
 
