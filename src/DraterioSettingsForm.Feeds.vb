@@ -5,8 +5,8 @@ Partial Public Class DraterioSettingsForm
 
     Public changenet As Integer
     Public changeres, changelate, changegr, onceres, oncelate, oncegr As Integer
-    Public grttl(375) As String
-    Public grloc(375) As String
+    Public storylink(375) As String
+    Public storytitle(375) As String
     Public REGSTATUS As String
     Public xmlfeed(16) As String
     Public feednumber As Integer
@@ -126,9 +126,9 @@ Partial Public Class DraterioSettingsForm
         End If
         For slot As Integer = 0 To 14
             Dim item As ToolStripItem = Me.MenuItems("ITEM" & (first + slot))
-            Me.grloc(first + slot) = If(slot < titles.Count, titles(slot), "")
-            Me.grttl(first + slot) = If(slot < links.Count, links(slot), "")
-            item.Text = Me.grloc(first + slot)
+            Me.storytitle(first + slot) = If(slot < titles.Count, titles(slot), "")
+            Me.storylink(first + slot) = If(slot < links.Count, links(slot), "")
+            item.Text = Me.storytitle(first + slot)
             item.Visible = (slot < titles.Count)
         Next
     End Sub
@@ -337,7 +337,7 @@ Partial Public Class DraterioSettingsForm
             Me.DocTrayIcon.ShowBalloonTip(0)
             Me.DocTrayIcon.Visible = False
             If Me.Buttonval < 500 Then
-                Process.Start("IExplore.exe", Me.grttl(Me.Buttonval))
+                Process.Start("IExplore.exe", Me.storylink(Me.Buttonval))
             Else
                 Process.Start("IExplore.exe", Form1.Loadposition(Me.Buttonval - 500))
             End If

@@ -66,7 +66,7 @@ Partial Public Class DraterioSettingsForm
     End Sub
     ''' <summary>
     ''' Acts on the shared Buttonval, not a parameter, so every caller must set Buttonval first; e
-    ''' only tells which mouse button was pressed. Below 500 opens the address at grttl(Buttonval).
+    ''' only tells which mouse button was pressed. Below 500 opens the address at storylink(Buttonval).
     ''' 500 to 599 opens Form1.Loadposition(Buttonval - 500), and 600 to 699 opens
     ''' Form2.Loadsposition(Buttonval - 600). 900 and up is held for registered users, and 700 to
     ''' 899 opens nothing. For example, 503 opens Form1.Loadposition(3).
@@ -74,8 +74,8 @@ Partial Public Class DraterioSettingsForm
     Sub Loadthebutton(ByVal e As MouseEventArgs)
         ' Slots 0 and 20 are rewritten on every call, so any value put there elsewhere is replaced
         ' before the lookups below.
-        grttl(0) = "http://www.nejm.org"
-        grttl(20) = "http://jama.ama-assn.org"
+        storylink(0) = "http://www.nejm.org"
+        storylink(20) = "http://jama.ama-assn.org"
         Dim X As Integer
         ' Any REGSTATUS other than that text, including an empty one, blocks the 900-and-up range.
         If Buttonval >= 900 And REGSTATUS <> "Registered Version" Then
@@ -93,7 +93,7 @@ Partial Public Class DraterioSettingsForm
             ' Right-click saving applies only below 500 and only when the registration branch was
             ' not taken. The same index picks both the entries saved here and the address opened
             ' below.
-            Form1.SaveLocation(grttl(Buttonval), grloc(Buttonval))
+            Form1.SaveLocation(storylink(Buttonval), storytitle(Buttonval))
             Form1.LoadLocation()
             DocTrayIcon.BalloonTipTitle = "Saving your feed and opening your selection"
             DocTrayIcon.BalloonTipText = "Your feed is now saved to your favorites"
@@ -106,7 +106,7 @@ Partial Public Class DraterioSettingsForm
         ' Reached for both mouse buttons, so a right-click saves the feed and then also opens the
         ' page.
         If Buttonval < 500 Then
-            Process.Start("IExplore.exe", grttl(Buttonval))
+            Process.Start("IExplore.exe", storylink(Buttonval))
         End If
         If Buttonval < 600 And Buttonval >= 500 Then
             Process.Start("IExplore.exe", Form1.Loadposition(Buttonval - 500))
@@ -278,9 +278,9 @@ Partial Public Class DraterioSettingsForm
             changelate = 0
             oncelate = oncelate + 1
         End If
-        ' An empty grloc(1) with changenet at 0 is treated as a failed fetch. This balloon repeats
+        ' An empty storytitle(1) with changenet at 0 is treated as a failed fetch. This balloon repeats
         ' on every tick while that holds.
-        If grloc(1) = "" And changenet = 0 Then
+        If storytitle(1) = "" And changenet = 0 Then
             DocTrayIcon.BalloonTipTitle = "Unable to retrieve xml data from one or more sites"
             DocTrayIcon.BalloonTipText = "An error has occurred connecting to the server.  The website may be down or it may be a network issue"
             DocTrayIcon.ShowBalloonTip(1000)
@@ -391,7 +391,7 @@ Partial Public Class DraterioSettingsForm
     ''' <summary>
     ''' Each ITEMn handler stores n in Buttonval before calling Loadthebutton, which reads it from
     ''' there, so the order of these two lines matters. All ITEM numbers here fall below 500, so
-    ''' they take the grttl path.
+    ''' they take the storylink path.
     ''' </summary>
     Private Sub ITEM1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ITEM1.MouseDown
         Buttonval = 1

@@ -22,9 +22,9 @@ Public Class Form2
     Private Sub SearchButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SearchButton.Click
         Dim lines As New List(Of String) From {Me.SearchText.Text}
         For slot As Integer = 0 To 375
-            Dim title As String = DraterioSettingsForm.grloc(slot)
+            Dim title As String = DraterioSettingsForm.storytitle(slot)
             If lines.Count <= 20 AndAlso title <> "" AndAlso title.IndexOf(Me.SearchText.Text, StringComparison.OrdinalIgnoreCase) >= 0 Then
-                lines.Add(DraterioSettingsForm.grttl(slot) & ControlChars.Tab & title)
+                lines.Add(DraterioSettingsForm.storylink(slot) & ControlChars.Tab & title)
             End If
         Next
         File.WriteAllLines(DataPath(SearchFile), lines)

@@ -25,7 +25,7 @@ Public Class FeedTests
                  Sub() WithFeed("content.nejm.org/rss/current.xml", Function(feed) "<html><body/></html>", Sub() tray.refreshme()))
         Assert.Equal(2, tray.feederrors)
         Assert.StartsWith("Some feeds could not be loaded", tray.DocTrayIcon.BalloonTipText)
-        Assert.Equal("", tray.grloc(1))
+        Assert.Equal("", tray.storytitle(1))
         Assert.False(tray.ITEM1.Available)
         Assert.False(tray.ITEM41.Available)
         Assert.Equal("Sample Study of Statin Refills", tray.ITEM22.Text)
