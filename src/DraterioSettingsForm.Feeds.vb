@@ -31,7 +31,7 @@ Partial Public Class DraterioSettingsForm
         Me.NotifyIcon1.Visible = True
 
         Me.changenet = 0
-        If Me.showballoon = 0 Then
+        If Me.timerrefresh = 0 Then
             Me.NotifyIcon1.BalloonTipTitle = "Refreshing your feeds.  Please Wait..."
             Me.NotifyIcon1.BalloonTipText = "This will take up to a minute. You'll be notified when DocTray is ready"
             Me.NotifyIcon1.ShowBalloonTip(20000)
@@ -77,7 +77,7 @@ Partial Public Class DraterioSettingsForm
         Form2.LoadLocation()
         Me.DocTrayIcon.Visible = True
         Me.NotifyIcon1.Visible = False
-        If Me.showballoon = 0 Then
+        If Me.timerrefresh = 0 Then
             If Me.feederrors = 0 Then
                 Me.DocTrayIcon.BalloonTipTitle = "DocTray is ready to use!"
                 Me.DocTrayIcon.BalloonTipText = "Your feeds are now refreshed"

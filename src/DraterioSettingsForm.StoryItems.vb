@@ -17,7 +17,7 @@ Partial Public Class DraterioSettingsForm
     ''' Set to 1 only while the timer's refresh and new-story check run, and back to 0 at the end;
     ''' it is 0 at all other times.
     ''' </summary>
-    Public showballoon As Integer
+    Public timerrefresh As Integer
     ''' <summary>
     ''' Text of the story last treated as seen. It starts unset, so the first tick that finds text
     ''' in ITEM2 counts that text as new.
@@ -744,7 +744,7 @@ Partial Public Class DraterioSettingsForm
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' The flag is raised before the refresh so that anything running during refreshme can see
         ' this pass was started by the timer.
-        showballoon = 1
+        timerrefresh = 1
         ' Stamps the tick time before the refresh, so it records when this pass began, not when it
         ' ended.
         start = Now
@@ -772,6 +772,6 @@ Partial Public Class DraterioSettingsForm
         End If
         ' Lowered on every path through the handler, so the flag is 0 between ticks. An exception
         ' from refreshme would skip this line and leave it at 1.
-        showballoon = 0
+        timerrefresh = 0
     End Sub
 End Class
