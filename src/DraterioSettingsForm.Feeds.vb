@@ -159,7 +159,7 @@ Partial Public Class DraterioSettingsForm
 
     End Sub
 
-    Private Sub FEED4_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles FEED8.MouseDown
+    Private Sub FEED8_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles FEED8.MouseDown
 
     End Sub
 
@@ -323,7 +323,7 @@ Partial Public Class DraterioSettingsForm
 
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click_2(ByVal sender As Object, ByVal e As EventArgs) Handles SUBMENU00.Click
+    Private Sub SUBMENU00_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SUBMENU00.Click
         If (Me.SUBMENU00.Checked = True) Then
             Me.SUBMENU00.Checked = False
         Else
@@ -354,7 +354,7 @@ Partial Public Class DraterioSettingsForm
     End Sub
 
 
-    Private Sub ToolStripMenuItem1_MouseLeave(ByVal sender As Object, ByVal e As EventArgs) Handles SUBMENU00.MouseLeave
+    Private Sub SUBMENU00_MouseLeave(ByVal sender As Object, ByVal e As EventArgs) Handles SUBMENU00.MouseLeave
 
     End Sub
 
