@@ -294,7 +294,6 @@ Partial Public Class DraterioSettingsForm
     Function encrypt(ByVal strInput As String)
         Dim intCode As Integer
         Dim intLetter As Integer
-        Dim strOutput As String
         Dim intLength As Integer
         Dim intStart As Integer
         ' PURPOSE: This function encrypts the string passed in the strInput parameter
@@ -321,7 +320,6 @@ Partial Public Class DraterioSettingsForm
 
 
         Dim intCode As Integer
-        Dim strOutput As String
         Dim intStart As Integer
         Dim intLength As Integer
         Dim x, y As Integer

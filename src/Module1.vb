@@ -40,13 +40,6 @@ Module Module1
         Dim desencrypt As ICryptoTransform
         Dim encoding As UTF8Encoding
         Dim bytearrayinput() As Byte
-        Dim appdata As String
-
-        Try
-            appdata = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData)
-        Catch e As Exception
-
-        End Try
 
         ' Create the output file
         fsOutput = New FileStream(sOutputFilename, FileMode.Create, FileAccess.Write)
